@@ -42,6 +42,7 @@ Public Class Form1
         ' The whole order is drawn again each round. Earlier steps are not kept when the sequence
         ' grows.
         losujKolory(Wpoziomu)
+        poziom.Text = Wpoziomu
 
         ' Each of the Wpoziomu steps waits a full interval, then flashes for half of it.
         For i As Integer = 0 To Wpoziomu - 1

@@ -1,0 +1,65 @@
+''' <summary>
+''' What the tests of both programs share: the thread that works as the program's window thread,
+''' pumping its message loop, and a mouse click on a tile.
+''' </summary>
+Module Pomoc
+    Private ReadOnly testy As New BlockingCollection(Of Action)
+    Private watekOkien As Thread
+
+    ''' <summary>
+    ''' Runs a test on the one thread that holds the windows, with the Windows Forms
+    ''' synchronization context, so the forms' Await continuations come back through the message
+    ''' loop. Mono's context sends them all to the thread that made the first one, so every test
+    ''' runs there. The windows are disposed after each test, so My.Forms makes new ones.
+    ''' </summary>
+    Sub NaWatkuOkna(test As Action)
+        SyncLock testy
+            If watekOkien Is Nothing Then
+                watekOkien = New Thread(Sub()
+                                            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                            For Each nastepny In testy.GetConsumingEnumerable()
+                                                nastepny()
+                                            Next
+                                        End Sub) With {.IsBackground = True}
+                watekOkien.SetApartmentState(ApartmentState.STA)
+                watekOkien.Start()
+            End If
+        End SyncLock
+        Dim blad As ExceptionDispatchInfo = Nothing
+        Dim koniec As New ManualResetEventSlim()
+        testy.Add(Sub()
+                      Try
+                          test()
+                      Catch ex As Exception
+                          blad = ExceptionDispatchInfo.Capture(ex)
+                      Finally
+                          For Each okno In Application.OpenForms.Cast(Of Form)().ToArray()
+                              okno.Dispose()
+                          Next
+                          koniec.Set()
+                      End Try
+                  End Sub)
+        koniec.Wait()
+        If blad IsNot Nothing Then blad.Throw()
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
+    Function Czekaj(warunek As Func(Of Boolean), Optional ms As Integer = 10000) As Boolean
+        Dim zegar = Stopwatch.StartNew()
+        While Not warunek() AndAlso zegar.ElapsedMilliseconds < ms
+            Application.DoEvents()
+            Thread.Sleep(1)
+        End While
+        Return warunek()
+    End Function
+
+    Sub Pompuj(ms As Integer)
+        Czekaj(Function() False, ms)
+    End Sub
+
+    ''' <summary>A left click in the middle of a tile, as the mouse gives it.</summary>
+    Sub Kliknij(kafel As Control)
+        Dim zdarzenie As New MouseEventArgs(MouseButtons.Left, 1, kafel.Width \ 2, kafel.Height \ 2, 0)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kafel, {zdarzenie})
+    End Sub
+End Module
