@@ -12,6 +12,7 @@ Partial Class Form1
     End Sub
 
     'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
@@ -238,4 +239,22 @@ Partial Class Form1
     End Sub
 
     Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents Panel11 As Panel
+    Friend WithEvents Panel12 As Panel
+    Friend WithEvents Button1 As Button
+    Friend WithEvents punkty As TextBox
+    Friend WithEvents poziom As TextBox
+    Friend WithEvents serce1 As PictureBox
+    Friend WithEvents serce2 As PictureBox
+    Friend WithEvents serce3 As PictureBox
 End Class

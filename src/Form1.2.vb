@@ -64,8 +64,9 @@ Public Class Form1
         For NumberList As Integer = 0 To wp Step 1
             'losujemy i dodajemy do listy (w konstruktrowze listy)
             Dim r As Integer
-            ' Random.Next excludes its upper bound, so every drawn value is between 1 and 11.
-            r = rr.Next(1, 12)
+            ' Random.Next excludes its upper bound, so every drawn value is between 1 and 12, one
+            ' for each tile.
+            r = rr.Next(1, 13)
             losowaLista.Add(r)
         Next
     End Sub
@@ -302,6 +303,19 @@ Public Class Form1
 
         punkty.Text = Wpunkty.ToString
     End Function
+
+    ''' <summary>
+    ''' Hides one heart per lost life, from right to left: serce3, then serce2, then serce1.
+    ''' </summary>
+    Private Sub odejmijserce()
+        If serce3.Visible Then
+            serce3.Visible = False
+        ElseIf serce2.Visible Then
+            serce2.Visible = False
+        Else
+            serce1.Visible = False
+        End If
+    End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs)
         timer1 = 0
 
