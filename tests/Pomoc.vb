@@ -57,6 +57,15 @@ Module Pomoc
         Czekaj(Function() False, ms)
     End Sub
 
+    Function Kafel(okno As Form, n As Integer) As Control
+        Return okno.Controls.Find("Panel" & n, True)(0)
+    End Function
+
+    ''' <summary>A tile that is not tile n, for a wrong click.</summary>
+    Function InnyKafel(n As Integer) As Integer
+        Return If(n = 1, 2, 1)
+    End Function
+
     ''' <summary>A left click in the middle of a tile, as the mouse gives it.</summary>
     Sub Kliknij(kafel As Control)
         Dim zdarzenie As New MouseEventArgs(MouseButtons.Left, 1, kafel.Width \ 2, kafel.Height \ 2, 0)

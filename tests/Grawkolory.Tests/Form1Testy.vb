@@ -16,10 +16,6 @@ Public Class Form1Testy
         Return gra
     End Function
 
-    Private Function Kafel(gra As Form1, n As Integer) As Control
-        Return gra.Controls.Find("Panel" & n, True)(0)
-    End Function
-
     ''' <summary>Starts a round and waits until its whole sequence has been shown.</summary>
     Private Sub Start(gra As Form1, zapalone As List(Of Integer))
         zapalone.Clear()
@@ -58,7 +54,7 @@ Public Class Form1Testy
                         Assert.Equal("1", gra.punkty.Text)
                         Assert.True(Czekaj(Function() zapalone.Count = 3))
                         Pompuj(150)
-                        Kliknij(Kafel(gra, If(zapalone(0) = 1, 2, 1)))
+                        Kliknij(Kafel(gra, InnyKafel(zapalone(0))))
                         Assert.True(Czekaj(Function() gra.Button1.Enabled))
                         Assert.Equal("0", gra.punkty.Text)
                     End Sub)
@@ -71,7 +67,7 @@ Public Class Form1Testy
                         Dim gra = Okno(20, 3, zapalone)
                         For Each widoczne In {({True, True, False}), ({True, False, False}), ({False, False, False})}
                             Start(gra, zapalone)
-                            Kliknij(Kafel(gra, If(zapalone(0) = 1, 2, 1)))
+                            Kliknij(Kafel(gra, InnyKafel(zapalone(0))))
                             Assert.True(Czekaj(Function() gra.Button1.Enabled))
                             Assert.Equal(1, gra.Wpoziomu)
                             Assert.Equal("0", gra.punkty.Text)
@@ -91,7 +87,7 @@ Public Class Form1Testy
                         Assert.True(gra.Button1.Enabled)
                         zapalone.Clear()
                         Kliknij(Kafel(gra, pierwszy))
-                        Kliknij(Kafel(gra, If(pierwszy = 1, 2, 1)))
+                        Kliknij(Kafel(gra, InnyKafel(pierwszy)))
                         Pompuj(200)
                         Assert.Empty(zapalone)
                         Assert.True(gra.serce3.Visible)

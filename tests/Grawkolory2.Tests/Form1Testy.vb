@@ -26,14 +26,6 @@ Public Class Form1Testy
         Return teksty
     End Function
 
-    Private Function Kafel(gra As Form1, n As Integer) As Control
-        Return gra.Controls.Find("Panel" & n, True)(0)
-    End Function
-
-    Private Function InnyKafel(n As Integer) As Integer
-        Return If(n = 1, 2, 1)
-    End Function
-
     <Fact>
     Sub Play_daje_3_zycia_0_punktow_i_sekwencje_Wpoziomu_plus_1_kafli()
         NaWatkuOkna(Sub()
