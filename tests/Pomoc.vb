@@ -5,6 +5,30 @@
 Module Pomoc
     Private ReadOnly testy As New BlockingCollection(Of Action)
     Private watekOkien As Thread
+    Private ReadOnly bledyOkien As New List(Of Exception)
+
+    ''' <summary>
+    ''' Mono drops an exception that an Async Sub handler of a form throws, where Windows ends the
+    ''' program with it. This context keeps it, so that the test fails.
+    ''' </summary>
+    Private Class KontekstOkna
+        Inherits SynchronizationContext
+        Private ReadOnly okna As New WindowsFormsSynchronizationContext()
+
+        Public Overrides Sub Post(d As SendOrPostCallback, state As Object)
+            okna.Post(Sub(s)
+                          Try
+                              d(s)
+                          Catch ex As Exception
+                              bledyOkien.Add(ex)
+                          End Try
+                      End Sub, state)
+        End Sub
+
+        Public Overrides Sub Send(d As SendOrPostCallback, state As Object)
+            okna.Send(d, state)
+        End Sub
+    End Class
 
     ''' <summary>
     ''' Runs a test on the one thread that holds the windows, with the Windows Forms
@@ -16,7 +40,8 @@ Module Pomoc
         SyncLock testy
             If watekOkien Is Nothing Then
                 watekOkien = New Thread(Sub()
-                                            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                            WindowsFormsSynchronizationContext.AutoInstall = False
+                                            SynchronizationContext.SetSynchronizationContext(New KontekstOkna())
                                             For Each nastepny In testy.GetConsumingEnumerable()
                                                 nastepny()
                                             Next
@@ -29,7 +54,9 @@ Module Pomoc
         Dim koniec As New ManualResetEventSlim()
         testy.Add(Sub()
                       Try
+                          bledyOkien.Clear()
                           test()
+                          If bledyOkien.Any() Then Throw bledyOkien(0)
                       Catch ex As Exception
                           blad = ExceptionDispatchInfo.Capture(ex)
                       Finally
