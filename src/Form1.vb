@@ -8,6 +8,8 @@ Public Class Form1
     Dim randomNum As New Random
     Dim iloscRozegranychGier As Integer = 0
     Dim enableMouseClickPanel As Boolean = False
+    ' Counts presses of Stop, so that a sequence or a round that was stopped does not go on.
+    Dim zatrzymania As Integer = 0
 
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -34,19 +36,23 @@ Public Class Form1
     Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Start is disabled while the sequence plays so a second run cannot overlap it.
         Button1.Enabled = False
+        Dim zatrzymaniaPrzedPokazem As Integer = zatrzymania
         Await pokazkolory()
-        ' Clicks are accepted only once the whole sequence has been shown.
-        enableMouseClickPanel = True
+        ' Clicks are accepted only once the whole sequence has been shown, unless Stop was pressed.
+        If zatrzymania = zatrzymaniaPrzedPokazem Then enableMouseClickPanel = True
     End Sub
     Private Async Function pokazkolory() As Task
         ' The whole order is drawn again each round. Earlier steps are not kept when the sequence
         ' grows.
         losujKolory(Wpoziomu)
         poziom.Text = Wpoziomu
+        Dim zatrzymaniaPrzedPokazem As Integer = zatrzymania
 
-        ' Each of the Wpoziomu steps waits a full interval, then flashes for half of it.
+        ' Each of the Wpoziomu steps waits a full interval, then flashes for half of it. Stop
+        ' empties losowaLista and ends the showing.
         For i As Integer = 0 To Wpoziomu - 1
             Await Task.Delay(interval)
+            If zatrzymania <> zatrzymaniaPrzedPokazem Then Return
             Await podswietlenieKoloru(losowaLista.Item(i))
 
         Next
@@ -255,10 +261,13 @@ Public Class Form1
         ' colour.
         Await Task.Delay(interval / 2)
         zgaszenieKoloru(liczba)
+        ' A click let in before Stop, a mistake or the end of the round is not checked.
+        If Not enableMouseClickPanel Then Return
 
         ' The next expected tile is the one at the position equal to the number of correct clicks
-        ' so far. Clicks only reach here while enableMouseClickPanel is True, and that flag is
-        ' cleared when the sequence is complete, so the index stays below losowaLista.Count.
+        ' so far. Clicks only get past the check above while enableMouseClickPanel is True, and
+        ' that flag is cleared when the sequence is complete, so the index stays below
+        ' losowaLista.Count.
         If liczba = losowaLista(listaUzytkownika.Count) Then
 
             listaUzytkownika.Add(liczba)
@@ -274,10 +283,12 @@ Public Class Form1
                 ' Clicks are blocked during the pause and replay so they are not checked against
                 ' the new sequence. They are enabled again only after it has been shown.
                 enableMouseClickPanel = False
+                Dim zatrzymaniaPrzedPokazem As Integer = zatrzymania
 
                 Await Task.Delay(2 * interval)
+                If zatrzymania <> zatrzymaniaPrzedPokazem Then Return
                 Await pokazkolory()
-                enableMouseClickPanel = True
+                If zatrzymania = zatrzymaniaPrzedPokazem Then enableMouseClickPanel = True
             End If
 
         Else
@@ -330,6 +341,7 @@ Public Class Form1
         listaUzytkownika.Clear()
         losowaLista.Clear()
         enableMouseClickPanel = False
+        zatrzymania += 1
 
     End Sub
 
