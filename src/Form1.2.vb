@@ -86,31 +86,32 @@ Public Class Form1
     Dim startColor As Double = 0.4
 
     Public Async Function podswietlenieKoloru(colorNumber As Integer) As Task
+        ' A lit tile takes startColor of its full opacity, so it shows paler than at rest.
         Select Case colorNumber
             Case 1
-                Panel1.BackColor = Color.FromArgb(CInt(255), Color.Blue)
+                Panel1.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Blue)
             Case 2
-                Panel2.BackColor = Color.FromArgb(CInt(255), Color.Red)
+                Panel2.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Red)
             Case 3
-                Panel3.BackColor = Color.FromArgb(CInt(255), Color.Black)
+                Panel3.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Black)
             Case 4
-                Panel4.BackColor = Color.FromArgb(CInt(255), Color.Yellow)
+                Panel4.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Yellow)
             Case 5
-                Panel5.BackColor = Color.FromArgb(CInt(255), Color.Brown)
+                Panel5.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Brown)
             Case 6
-                Panel6.BackColor = Color.FromArgb(CInt(255), Color.Indigo)
+                Panel6.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Indigo)
             Case 7
-                Panel7.BackColor = Color.FromArgb(CInt(255), Color.DeepPink)
+                Panel7.BackColor = Color.FromArgb(CInt(255 * startColor), Color.DeepPink)
             Case 8
-                Panel8.BackColor = Color.FromArgb(CInt(255), Color.Cyan)
+                Panel8.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Cyan)
             Case 9
-                Panel9.BackColor = Color.FromArgb(255, Color.Fuchsia)
+                Panel9.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Fuchsia)
             Case 10
-                Panel10.BackColor = Color.FromArgb(255, Color.Teal)
+                Panel10.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Teal)
             Case 11
-                Panel11.BackColor = Color.FromArgb(255, Color.Lime)
+                Panel11.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Lime)
             Case 12
-                Panel12.BackColor = Color.FromArgb(255, Color.OrangeRed)
+                Panel12.BackColor = Color.FromArgb(CInt(255 * startColor), Color.OrangeRed)
         End Select
 
         ' The tile stays lit for interval milliseconds before its color is restored.
@@ -120,15 +121,15 @@ Public Class Form1
     Public Async Sub zgaszenieKoloru(colorNumber As Integer)
         Select Case colorNumber
 
-            Case 1, 8
+            Case 1
                 Panel1.BackColor = Color.FromArgb((CInt(255)), Color.Blue)
-            Case 2, 9
+            Case 2
                 Panel2.BackColor = Color.FromArgb(255, Color.Red)
-            Case 3, 10
+            Case 3
                 Panel3.BackColor = Color.FromArgb(255, Color.Black)
-            Case 4, 11
+            Case 4
                 Panel4.BackColor = Color.FromArgb(255, Color.Yellow)
-            Case 5, 12
+            Case 5
                 Panel5.BackColor = Color.FromArgb(255, Color.Brown)
             Case 6, 13
                 Panel6.BackColor = Color.FromArgb(255, Color.Indigo)
@@ -241,7 +242,8 @@ Public Class Form1
     End Sub
     Async Function sprawdzLiczbe(clickNumber As Integer) As Task
         ' Clicks stay blocked while this click is evaluated. Every path that continues the game
-        ' turns them back on.
+        ' turns them back on. A click let in before they were blocked is not evaluated.
+        If Not enableMouseClickPanel Then Exit Function
         enableMouseClickPanel = False
 
         listaUzytkownika.Add(clickNumber)
@@ -250,7 +252,8 @@ Public Class Form1
         If losowaLista.Item(listaUzytkownika.Count - 1) = clickNumber Then
             ' Each correct click is worth the current level in points.
             Wpunkty = Wpunkty + Wpoziomu
-            enableMouseClickPanel = True
+            ' Once the round is complete, clicks stay blocked until the next sequence is shown.
+            enableMouseClickPanel = listaUzytkownika.Count < losowaLista.Count
         Else
 
             zycia -= 1

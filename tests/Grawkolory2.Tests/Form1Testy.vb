@@ -35,7 +35,10 @@ Public Class Form1Testy
                         gra.Wpunkty = 7
                         gra.serce3.Visible = False
                         gra.serce2.Visible = False
+                        Dim kolory = Enumerable.Range(1, 12).Select(Function(n) Kafel(gra, n).BackColor.ToArgb()).ToArray()
                         gra.Button1.PerformClick()
+                        Dim pierwszy = gra.losowaLista(0)
+                        Assert.NotEqual(kolory(pierwszy - 1), Kafel(gra, pierwszy).BackColor.ToArgb())
                         Assert.False(gra.Button1.Enabled)
                         Assert.Equal(3, gra.zycia)
                         Assert.True(gra.serce1.Visible And gra.serce2.Visible And gra.serce3.Visible)
@@ -45,6 +48,7 @@ Public Class Form1Testy
                         Assert.All(gra.losowaLista, Sub(n) Assert.InRange(n, 1, 12))
                         Assert.Contains(12, gra.losowaLista)
                         Assert.True(Czekaj(Function() gra.enableMouseClickPanel))
+                        Assert.Equal(kolory, Enumerable.Range(1, 12).Select(Function(n) Kafel(gra, n).BackColor.ToArgb()))
                     End Sub)
     End Sub
 
@@ -58,6 +62,11 @@ Public Class Form1Testy
                         Kliknij(Kafel(gra, sekwencja(0)))
                         Assert.True(Czekaj(Function() gra.punkty.Text = "1"))
                         Kliknij(Kafel(gra, sekwencja(1)))
+                        ' Clicks right after the round is complete, in its last flash and in the pause, are
+                        ' not counted.
+                        Kliknij(Kafel(gra, sekwencja(1)))
+                        Pompuj(100)
+                        Kliknij(Kafel(gra, sekwencja(0)))
                         ' Round(Sqrt(1 round) + 500 / 20) = 26
                         Assert.True(Czekaj(Function() gra.poziom.Text = "26"))
                         Assert.True(Czekaj(Function() gra.punkty.Text = "2"))
@@ -100,6 +109,17 @@ Public Class Form1Testy
                         Assert.Equal({"Przegrałeś, twój wynik to: 1"}, teksty)
                         Assert.False(gra.serce3.Visible)
                         Assert.Empty(gra.losowaLista)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Sub Puszczenie_myszy_przywraca_kolor_tego_kafla()
+        NaWatkuOkna(Sub()
+                        Dim gra = Okno(20)
+                        Dim kolor = Kafel(gra, 8).BackColor.ToArgb()
+                        gra.podswietlenieKoloru(8)
+                        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Kafel(gra, 8), {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                        Assert.Equal(kolor, Kafel(gra, 8).BackColor.ToArgb())
                     End Sub)
     End Sub
 End Class
