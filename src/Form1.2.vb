@@ -12,7 +12,7 @@ Public Class Form1
     Public interval As Integer = 500
     Dim user As Bitmap
     Public Wpoziomu As Integer = 1
-    Public WpoziomieFirstProductie As Integer = 1
+    Public poziomStartowy As Integer = 1
     Public Wpunkty As Integer = 0
     Dim counter_level As Integer = 0
     Dim pk As Integer = 0
@@ -40,7 +40,7 @@ Public Class Form1
         losujKolory(Wpoziomu)
         Await pokazkolory() 'sekwencje
     End Sub
-    Private Sub FormMousedown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseUp, Panel2.MouseUp, Panel3.MouseUp, Panel4.MouseUp _
+    Private Sub Panel_MouseUp(sender As Object, e As MouseEventArgs) Handles Panel1.MouseUp, Panel2.MouseUp, Panel3.MouseUp, Panel4.MouseUp _
             , Panel5.MouseUp, Panel6.MouseUp, Panel7.MouseUp, Panel8.MouseUp, Panel9.MouseUp, Panel10.MouseUp, Panel11.MouseUp, Panel12.MouseUp
         ' Name.Substring(5) drops "Panel", so "Panel10" gives 10. The parse needs every handled
         ' panel to keep that naming.
@@ -48,12 +48,11 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' This only leaves WpoziomieFirstProductie equal to Wpoziomu, and the loop count has no
-    ''' effect.
+    ''' This only leaves poziomStartowy equal to Wpoziomu, and the loop count has no effect.
     ''' </summary>
     Private Sub PoziomTrudności()
-        For NumberList = 0 To Wpoziomu Step 1
-            WpoziomieFirstProductie = Wpoziomu
+        For index = 0 To Wpoziomu Step 1
+            poziomStartowy = Wpoziomu
         Next
     End Sub
 
@@ -61,7 +60,7 @@ Public Class Form1
         Dim rr As New Random
         ' The loop runs from 0 to wp inclusive and adds wp + 1 entries. For example, level 1 gives
         ' a sequence of two tiles.
-        For NumberList As Integer = 0 To wp Step 1
+        For index As Integer = 0 To wp Step 1
             'losujemy i dodajemy do listy (w konstruktrowze listy)
             Dim r As Integer
             ' Random.Next excludes its upper bound, so every drawn value is between 1 and 12, one
@@ -83,35 +82,35 @@ Public Class Form1
         'podlaczona funkcja pod myszy (gdy uzytkownik "klika" wtedy dodajemy go do listy (klas. listaUzytkownika)
     End Function
     Dim interval1 As Integer = 500
-    Dim startColor As Double = 0.4
+    Dim litOpacity As Double = 0.4
 
     Public Async Function podswietlenieKoloru(colorNumber As Integer) As Task
-        ' A lit tile takes startColor of its full opacity, so it shows paler than at rest.
+        ' A lit tile is drawn at litOpacity of full opacity, so it shows paler than at rest.
         Select Case colorNumber
             Case 1
-                Panel1.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Blue)
+                Panel1.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Blue)
             Case 2
-                Panel2.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Red)
+                Panel2.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Red)
             Case 3
-                Panel3.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Black)
+                Panel3.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Black)
             Case 4
-                Panel4.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Yellow)
+                Panel4.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Yellow)
             Case 5
-                Panel5.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Brown)
+                Panel5.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Brown)
             Case 6
-                Panel6.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Indigo)
+                Panel6.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Indigo)
             Case 7
-                Panel7.BackColor = Color.FromArgb(CInt(255 * startColor), Color.DeepPink)
+                Panel7.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.DeepPink)
             Case 8
-                Panel8.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Cyan)
+                Panel8.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Cyan)
             Case 9
-                Panel9.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Fuchsia)
+                Panel9.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Fuchsia)
             Case 10
-                Panel10.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Teal)
+                Panel10.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Teal)
             Case 11
-                Panel11.BackColor = Color.FromArgb(CInt(255 * startColor), Color.Lime)
+                Panel11.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.Lime)
             Case 12
-                Panel12.BackColor = Color.FromArgb(CInt(255 * startColor), Color.OrangeRed)
+                Panel12.BackColor = Color.FromArgb(CInt(255 * litOpacity), Color.OrangeRed)
         End Select
 
         ' The tile stays lit for interval milliseconds before its color is restored.
