@@ -56,17 +56,15 @@ Public Class Form1
         Next
     End Sub
 
-    Public Async Sub losujKolory(wp As Integer)
+    Public Sub losujKolory(wp As Integer)
         Dim rr As New Random
         ' The loop runs from 0 to wp inclusive and adds wp + 1 entries. For example, level 1 gives
         ' a sequence of two tiles.
         For index As Integer = 0 To wp Step 1
             'losujemy i dodajemy do listy (w konstruktrowze listy)
-            Dim r As Integer
             ' Random.Next excludes its upper bound, so every drawn value is between 1 and 12, one
             ' for each tile.
-            r = rr.Next(1, 13)
-            losowaLista.Add(r)
+            losowaLista.Add(rr.Next(1, 13))
         Next
     End Sub
     Dim red As Boolean = False
@@ -117,11 +115,11 @@ Public Class Form1
         Await Task.Delay(interval)
         zgaszenieKoloru(colorNumber)
     End Function
-    Public Async Sub zgaszenieKoloru(colorNumber As Integer)
+    Public Sub zgaszenieKoloru(colorNumber As Integer)
         Select Case colorNumber
 
             Case 1
-                Panel1.BackColor = Color.FromArgb((CInt(255)), Color.Blue)
+                Panel1.BackColor = Color.FromArgb(255, Color.Blue)
             Case 2
                 Panel2.BackColor = Color.FromArgb(255, Color.Red)
             Case 3
@@ -295,10 +293,7 @@ Public Class Form1
             iloscRozegranychGier += 1
             ' The level is Round(Sqrt(rounds) + 500 / interval). With interval 500, one round
             ' gives 1 + 1 = 2, two rounds give 2.41, which rounds to 2, and four rounds give 3.
-            Dim zm1 As Double = Math.Sqrt(iloscRozegranychGier)
-            Dim zm2 As Double = 500 / interval
-            Dim zm As Integer = CInt(Math.Round(zm1 + zm2, 0))
-            Wpoziomu = zm
+            Wpoziomu = CInt(Math.Round(Math.Sqrt(iloscRozegranychGier) + 500 / interval, 0))
             poziom.Text = Wpoziomu.ToString
             enableMouseClickPanel = True
         End If
