@@ -269,7 +269,7 @@ Public Class Form1
                 If poinformowanie = Windows.Forms.DialogResult.OK Then
                     ' After a mistake the player gets a new random sequence at the same level, not
                     ' a replay of the old one.
-                    Await Task.Delay(500)
+                    Await Task.Delay(interval1)
                     listaUzytkownika.Clear()
                     losowaLista.Clear()
                     losujKolory(Wpoziomu)
@@ -283,7 +283,7 @@ Public Class Form1
         ' The round is complete once the player has clicked as many tiles as the sequence holds.
         ' After a mistake both lists are rebuilt, so this test cannot pass on the same click.
         If listaUzytkownika.Count = losowaLista.Count Then
-            Await Task.Delay(500)
+            Await Task.Delay(interval1)
             listaUzytkownika.Clear()
             losowaLista.Clear()
             ' The next sequence is drawn and shown with the old level before Wpoziomu changes. The
