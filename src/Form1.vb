@@ -65,9 +65,8 @@ Public Class Form1
         Dim poprzedniLos As Integer = 0
 
         For j As Integer = 0 To poziom - 1
-            Dim liczba As Integer = 0
             ' The upper bound is exclusive, so the result is 1 to 12, one number per panel.
-            liczba = randomNum.Next(1, 13)
+            Dim liczba As Integer = randomNum.Next(1, 13)
 
             ' The same tile is never drawn twice in a row. poprzedniLos starts at 0, which Next(1,
             ' 13) never returns, so the first draw is unconstrained.
@@ -80,10 +79,9 @@ Public Class Form1
     End Sub
 
     Private Async Function podswietlenieKoloru(ByVal numerKoloru As Integer) As Task
-        Dim interv As Integer = 0
         ' interval / 2 is a floating division rounded into an Integer. For example, 500 gives a
         ' 250 ms flash.
-        interv = interval / 2
+        Dim interv As Integer = interval / 2
         Select Case (numerKoloru)
             Case 1 'blue
                 Panel1.BackColor = Color.FromArgb(255, Color.Blue)
